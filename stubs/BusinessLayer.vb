@@ -12,8 +12,6 @@ Namespace Business
         Private _CurrentRowIndex As Integer = -1
         Private ReadOnly _SavedRows As New Stack(Of DataRow)
         Private ReadOnly _BrokenRules As New List(Of KeyValuePair(Of String, String))
-        Private _RequiredFields As RequiredFieldsCollection
-        Private _ParentRelationship As IBusinessParentRelationship
 
         Public Sub New()
             _Table = New DataTable(TableName)
@@ -52,22 +50,7 @@ Namespace Business
 #End Region
 
         Public Overridable Property RequiredFields As RequiredFieldsCollection
-            Get
-                Return _RequiredFields
-            End Get
-            Set(ByVal Value As RequiredFieldsCollection)
-                _RequiredFields = Value
-            End Set
-        End Property
-
         Public Overridable Property ParentRelationship As IBusinessParentRelationship
-            Get
-                Return _ParentRelationship
-            End Get
-            Set(ByVal Value As IBusinessParentRelationship)
-                _ParentRelationship = Value
-            End Set
-        End Property
 
         Public Property ParentContainer As System.Windows.Forms.ContainerControl
         Public Property SynchronizingObject As System.ComponentModel.ISynchronizeInvoke
