@@ -109,9 +109,16 @@ Namespace Business
             _CurrentRowIndex = -1
         End Sub
 
-        ''' <summary>Appends a new row, makes it the current row, then raises SetDefaultValues.</summary>
+        ''' <summary>
+        ''' Appends a new row, with "" in each text column and the type's default in the others,
+        ''' makes it the current row, then raises SetDefaultValues.
+        ''' </summary>
         Public Sub Add()
-            _Table.Rows.Add(_Table.NewRow())
+            Dim row As DataRow = _Table.NewRow()
+            For Each column As DataColumn In _Table.Columns
+                row(column) = If(column.DataType Is GetType(String), CObj(""), Activator.CreateInstance(column.DataType))
+            Next
+            _Table.Rows.Add(row)
             _CurrentRowIndex = _Table.Rows.Count - 1
             RaiseEvent SetDefaultValues()
         End Sub

@@ -33,6 +33,14 @@ End Class
 Public Class CustomerTests
 
     <Fact>
+    Public Sub ANewCustomerReadsBackEmptyFieldsInsteadOfThrowing()
+        Dim customers As New Customer()
+        customers.Add()
+        Assert.Equal(0, customers.cust_pk)
+        Assert.Equal("", customers.cust_Company)
+    End Sub
+
+    <Fact>
     Public Sub ACustomerComesBackThroughBinarySerializationWithItsRowsAndCurrentRow()
         Dim customers As New Customer()
         customers.Add()
