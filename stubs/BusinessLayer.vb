@@ -116,7 +116,7 @@ Namespace Business
         Public Sub Add()
             Dim row As DataRow = _Table.NewRow()
             For Each column As DataColumn In _Table.Columns
-                row(column) = If(column.DataType Is GetType(String), CObj(""), Activator.CreateInstance(column.DataType))
+                row(column) = If(column.DataType Is GetType(String), "", Activator.CreateInstance(column.DataType))
             Next
             _Table.Rows.Add(row)
             _CurrentRowIndex = _Table.Rows.Count - 1
